@@ -8,6 +8,15 @@ Imports System.Runtime.InteropServices
 
 Namespace Global.Shell32
 ''' <summary>
+''' The GUID names the shell's dispatch interface; only NameSpace, which the program calls, is
+''' declared.
+''' </summary>
+<ComImport(), Guid("D8F015C0-C278-11CE-A49E-444553540000"), TypeIdentifier()> _
+Public Interface Shell
+    <DispId(1610743810)> _
+    Function [NameSpace](<MarshalAs(UnmanagedType.Struct), [In]()> ByVal vDir As Object) As <MarshalAs(UnmanagedType.Interface)> Folder
+End Interface
+''' <summary>
 ''' The GUID names the shell's Folder interface. TypeIdentifier matches this local declaration to
 ''' it, so DispIds must keep the shell's values.
 ''' </summary>

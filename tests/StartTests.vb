@@ -1,0 +1,22 @@
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartShowsStoredSettingsAndExitStoresMinutes()
+        OnUiThread(Sub()
+                       SetSetting("Music", "Filename", "/music/song.mp3")
+                       SetSetting("Playlist", "File1", "/music/a.mp3")
+                       SetSetting("Playlist", "File2", "/music/b.mp3")
+                       SetSetting("Playlist", "Enabled", "True")
+                       SetSetting("Time", "SelectedIndex", "4")
+                       Dim form As frmMain = StartMain()
+                       Assert.Equal("/music/song.mp3", form.lblMusic.Text)
+                       Assert.Equal(2, intPlaylistCount)
+                       Assert.True(form.chkPlayRandomFromPlaylist.Checked)
+                       Assert.Equal(4, form.lstBoxAdd.SelectedIndex)
+
+                       form.lstBoxAdd.SelectedIndex = 9
+                       form.Close()
+                       Assert.Equal(9, StartMain().lstBoxAdd.SelectedIndex)
+                   End Sub)
+    End Sub
+End Class

@@ -1,0 +1,77 @@
+' Helpers that let the tests drive the program's forms as a user would, under Mono's Windows Forms.
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+Imports Microsoft.Win32
+
+Friend Module UiHelper
+    Friend Const AlarmKey As String = "HKEY_CURRENT_USER\Software\Telvelia.com\Alarm\"
+
+    ''' <summary>
+    ''' Runs the body on a fresh STA thread, as Windows Forms wants, with the program's registry
+    ''' key emptied first. Each thread gets its own default form instances. A failure is thrown
+    ''' again on the caller's thread.
+    ''' </summary>
+    Friend Sub OnUiThread(ByVal body As Action)
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Dim worker As New Thread(Sub()
+                                     Try
+                                         Registry.CurrentUser.DeleteSubKeyTree("Software\Telvelia.com", False)
+                                         body()
+                                     Catch ex As Exception
+                                         failure = ExceptionDispatchInfo.Capture(ex)
+                                     End Try
+                                 End Sub)
+        worker.SetApartmentState(ApartmentState.STA)
+        worker.Start()
+        worker.Join()
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    ''' <summary>
+    ''' The main form as the program starts it (My.MyApplication's main form is the default
+    ''' instance), shown so that its Load runs.
+    ''' </summary>
+    Friend Function StartMain() As frmMain
+        Dim form As frmMain = Global.Alarm.My.MyProject.Forms.frmMain
+        form.Show()
+        Return form
+    End Function
+
+    ''' <summary>
+    ''' Answers the next modal window (MsgBox, InputBox, a dialog) from inside its own loop and
+    ''' returns nothing; answer gets the window and ends the modal call, by Close or a click.
+    ''' </summary>
+    Friend Sub WhenModal(ByVal answer As Action(Of Form))
+        Dim tmrAnswer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tmrAnswer.Tick, Sub()
+                                       For Each form As Form In Application.OpenForms
+                                           If form.Modal AndAlso form.Visible Then
+                                               tmrAnswer.Stop()
+                                               answer(form)
+                                               Return
+                                           End If
+                                       Next
+                                   End Sub
+        tmrAnswer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Pumps messages until the condition holds or the seconds run out; returns the condition.
+    ''' </summary>
+    Friend Function PumpUntil(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 5) As Boolean
+        Dim dteEnd As Date = Now.AddSeconds(seconds)
+        Do Until condition() OrElse Now > dteEnd
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+        Return condition()
+    End Function
+
+    Friend Sub SetSetting(ByVal strKey As String, ByVal strName As String, ByVal value As Object)
+        My.Computer.Registry.SetValue(AlarmKey & strKey, strName, value)
+    End Sub
+
+    Friend Function GetSetting(ByVal strKey As String, ByVal strName As String) As Object
+        Return My.Computer.Registry.GetValue(AlarmKey & strKey, strName, Nothing)
+    End Function
+End Module

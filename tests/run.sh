@@ -1,0 +1,13 @@
+#!/usr/bin/env bash
+# Builds the program and its tests, then runs the tests under Mono (in Xvfb when there is no
+# display), with HOME set to a fresh folder so that Mono's registry starts empty.
+set -euo pipefail
+cd "$(dirname "$0")/.."
+dotnet build tests/Alarm.Tests.vbproj
+runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
+export HOME="$(mktemp -d)"
+display=(); [ -n "${DISPLAY:-}" ] || display=(xvfb-run -a)
+# -noshadow: a shadow copy would hide libkernel32.so from Mono.
+"${display[@]}" mono "$runner" tests/bin/Debug/net48/Alarm.Tests.dll -noshadow -parallel none | tee "$HOME/results.txt"
+grep -oE 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+' "$HOME/results.txt" |
+  awk -F'[:,] *' '{ print $2 - $4 - $6 " passed, " $4 + $6 " failed" }'

@@ -74,4 +74,34 @@ Friend Module UiHelper
     Friend Function GetSetting(ByVal strKey As String, ByVal strName As String) As Object
         Return My.Computer.Registry.GetValue(AlarmKey & strKey, strName, Nothing)
     End Function
+
+    ''' <summary>
+    ''' Writes a silent 8 kHz, 8-bit mono WAV file of the given length and returns its path.
+    ''' </summary>
+    Friend Function MakeWav(ByVal seconds As Integer) As String
+        Dim strPath As String = TempFile(".wav")
+        Dim data(8000 * seconds - 1) As Byte
+        Using writer As New IO.BinaryWriter(IO.File.Create(strPath))
+            writer.Write("RIFF".ToCharArray())
+            writer.Write(36 + data.Length)
+            writer.Write("WAVEfmt ".ToCharArray())
+            writer.Write(16)
+            writer.Write(CShort(1))
+            writer.Write(CShort(1))
+            writer.Write(8000)
+            writer.Write(8000)
+            writer.Write(CShort(1))
+            writer.Write(CShort(8))
+            writer.Write("data".ToCharArray())
+            writer.Write(data.Length)
+            writer.Write(data)
+        End Using
+        Return strPath
+    End Function
+
+    Friend Function TempFile(ByVal strExtension As String, Optional ByVal strText As String = "") As String
+        Dim strPath As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & strExtension)
+        IO.File.WriteAllText(strPath, strText)
+        Return strPath
+    End Function
 End Module

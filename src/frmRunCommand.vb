@@ -43,25 +43,25 @@ Public Class frmRunCommand
         ' The in-memory flags are set inside this block, so a failed write before them leaves them
         ' unchanged, while the text settings above are already updated.
         Try
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Northwind.example\Alarm\RunCommand", "Command", txtCommand.Text)
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Northwind.example\Alarm\RunCommand", "CmdLineArguments", txtCommandLineArguments.Text)
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Northwind.example\Alarm\RunCommand", "Send Keys", txtSendKeys.Text)
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Northwind.example\Alarm\RunCommand", "Send Keys Delay", intSendKeysDelay)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Alarm\RunCommand", "Command", txtCommand.Text)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Alarm\RunCommand", "CmdLineArguments", txtCommandLineArguments.Text)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Alarm\RunCommand", "Send Keys", txtSendKeys.Text)
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Alarm\RunCommand", "Send Keys Delay", intSendKeysDelay)
             If chkStopOnExit.Checked Then
                 blnRunCommandStopAtExit = True
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Northwind.example\Alarm\RunCommand", "StopIt", True)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Alarm\RunCommand", "StopIt", True)
             Else
                 blnRunCommandStopAtExit = False
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Northwind.example\Alarm\RunCommand", "StopIt", False)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Alarm\RunCommand", "StopIt", False)
             End If
 
             If chkEnabled.Checked Then
                 blnRunCommandAtAlarm = True
                 ' "Set" holds the Enabled state.
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Northwind.example\Alarm\RunCommand", "Set", True)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Alarm\RunCommand", "Set", True)
             Else
                 blnRunCommandAtAlarm = False
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Northwind.example\Alarm\RunCommand", "Set", False)
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Alarm\RunCommand", "Set", False)
             End If
         Catch ex As Exception
         End Try

@@ -357,10 +357,10 @@ Public Class frmMain
             chkPlayAllFilesRandomly.Checked = True
         End If
         'Set time add minutes (Max 1000 minutes)
-        For i = 1000 To 1 Step -1
+        For i = 1 To 1000
             lstBoxAdd.Items.Add(i)
         Next
-        ' Items run from 1000 down to 1, so index i holds 1000 - i minutes; index 19 holds 981.
+        ' Items run from 1 to 1000, so index i holds i + 1 minutes; index 19 holds 20.
         lstBoxAdd.SelectedIndex = Val(strSavedSelectedIndex)
     End Sub
 

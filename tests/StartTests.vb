@@ -19,4 +19,20 @@ Public Class StartTests
                        Assert.Equal(9, StartMain().lstBoxAdd.SelectedIndex)
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AFreshStartOffers20MinutesWhichAddPutsOnThePickerAndResetSetsNow()
+        OnUiThread(Sub()
+                       Dim form As frmMain = StartMain()
+                       Assert.Equal(20, form.lstBoxAdd.SelectedItem)
+                       Dim dteSet As New Date(2026, 12, 15, 7, 0, 0)
+                       form.DateTimePicker1.Value = dteSet
+                       form.btnAdd.PerformClick()
+                       Assert.Equal(dteSet.AddMinutes(20), form.DateTimePicker1.Value)
+                       Dim dteReset As Date = Now
+                       form.btnReset.PerformClick()
+                       Assert.InRange(form.DateTimePicker1.Value, dteReset, Now)
+                       form.Close()
+                   End Sub)
+    End Sub
 End Class

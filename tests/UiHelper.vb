@@ -44,13 +44,11 @@ Friend Module UiHelper
     Friend Sub WhenModal(ByVal answer As Action(Of Form))
         Dim tmrAnswer As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler tmrAnswer.Tick, Sub()
-                                       For Each form As Form In Application.OpenForms
-                                           If form.Modal AndAlso form.Visible Then
-                                               tmrAnswer.Stop()
-                                               answer(form)
-                                               Return
-                                           End If
-                                       Next
+                                       ' The last one open is the innermost.
+                                       Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(form) form.Modal AndAlso form.Visible)
+                                       If dialog Is Nothing Then Return
+                                       tmrAnswer.Stop()
+                                       answer(dialog)
                                    End Sub
         tmrAnswer.Start()
     End Sub
@@ -102,6 +100,27 @@ Friend Module UiHelper
     Friend Function TempFile(ByVal strExtension As String, Optional ByVal strText As String = "") As String
         Dim strPath As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & strExtension)
         IO.File.WriteAllText(strPath, strText)
+        Return strPath
+    End Function
+
+    ''' <summary>
+    ''' Answers the next modal InputBox or file dialog: types the text into its box and confirms.
+    ''' </summary>
+    Friend Sub WhenAsked(ByVal strAnswer As String)
+        WhenModal(Sub(dialog)
+                      Dim box As Control = dialog.Controls.OfType(Of TextBox)().FirstOrDefault()
+                      If box Is Nothing Then box = dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                      box.Text = strAnswer
+                      dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK" OrElse b.Text = "Open").PerformClick()
+                  End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A player program that stays running until it is killed.
+    ''' </summary>
+    Friend Function SleepingPlayer() As String
+        Dim strPath As String = TempFile(".sh", "#!/bin/sh" & vbLf & "exec sleep 30" & vbLf)
+        Process.Start("chmod", "+x " & strPath).WaitForExit()
         Return strPath
     End Function
 End Module

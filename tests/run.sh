@@ -8,7 +8,7 @@ runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tool
 export HOME="$(mktemp -d)"
 display=(); [ -n "${DISPLAY:-}" ] || display=(xvfb-run -a)
 # -noshadow: a shadow copy would hide libkernel32.so from Mono.
-"${display[@]}" mono "$runner" tests/bin/Debug/net48/Alarm.Tests.dll -noshadow -parallel none | tee "$HOME/results.txt" || status=$?
+timeout 1200 "${display[@]}" mono "$runner" tests/bin/Debug/net48/Alarm.Tests.dll -noshadow -parallel none | tee "$HOME/results.txt" || status=$?
 grep -oE 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+' "$HOME/results.txt" |
   awk -F'[:,] *' '{ print $2 - $4 - $6 " passed, " $4 + $6 " failed" }'
 exit "${status:-0}"

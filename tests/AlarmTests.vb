@@ -1,0 +1,66 @@
+Public Class AlarmTests
+
+    <Fact>
+    Public Sub StartTimerWithNoFileAndNoPlaylistRefuses()
+        OnUiThread(Sub()
+                       Dim strTitle As String = Nothing
+                       WhenModal(Sub(box)
+                                     strTitle = box.Text
+                                     box.Close()
+                                 End Sub)
+                       Dim form As frmMain = StartMain()
+                       form.btnStartTimer.PerformClick()
+                       Assert.Equal("Start Timer", strTitle)
+                       Assert.False(form.Timer1.Enabled)
+                       Assert.Equal("Start Timer", form.btnStartTimer.Text)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StartTimerArmsAndAtTheSetTimePlaysTheFileAndFreesTheControls()
+        OnUiThread(Sub()
+                       SetSetting("Music", "Player", "/bin/true")
+                       SetSetting("Music", "Filename", MakeWav(1))
+                       Dim form As frmMain = StartMain()
+                       form.DateTimePicker1.Value = Now.AddSeconds(1)
+                       form.btnStartTimer.PerformClick()
+                       Assert.True(form.Timer1.Enabled)
+                       Assert.Equal("Started", form.btnStartTimer.Text)
+                       Assert.False(form.btnStartTimer.Enabled OrElse form.btnAdd.Enabled OrElse form.btnReset.Enabled OrElse form.DateTimePicker1.Enabled)
+                       Assert.True(PumpUntil(Function() strLog <> ""))
+                       Assert.False(form.Timer1.Enabled)
+                       Assert.Equal("", form.lblAlarmTime.Text)
+                       Assert.True(form.btnStartTimer.Enabled AndAlso form.btnAdd.Enabled AndAlso form.btnReset.Enabled AndAlso form.DateTimePicker1.Enabled)
+                       form.Close()
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ControlMenuTimerOffDisarmsSkipPlaysAgainAndStopKillsAndDisarms()
+        OnUiThread(Sub()
+                       SetSetting("Music", "Player", SleepingPlayer())
+                       SetSetting("Music", "Filename", MakeWav(1))
+                       Dim form As frmMain = StartMain()
+                       form.DateTimePicker1.Value = Now.AddHours(1)
+                       form.btnStartTimer.PerformClick()
+                       form.OffToolStripMenuItem.PerformClick()
+                       Assert.False(form.Timer1.Enabled)
+                       Assert.True(form.btnStartTimer.Enabled)
+
+                       form.btnPlay.PerformClick()
+                       Dim first As Process = Process.GetProcessById(form.Process1.Id)
+                       form.SkipToNextSongToolStripMenuItem.PerformClick()
+                       Assert.True(first.WaitForExit(5000))
+                       Assert.False(form.Process1.HasExited)
+                       Assert.Equal(3, Split(strLog, vbCrLf).Length)
+
+                       form.btnStartTimer.PerformClick()
+                       form.btnPlay.PerformClick()
+                       form.StopToolStripMenuItem.PerformClick()
+                       Assert.True(form.Process1.WaitForExit(5000))
+                       Assert.False(form.Timer1.Enabled)
+                       Assert.True(form.btnStartTimer.Enabled)
+                       form.Close()
+                   End Sub)
+    End Sub
+End Class

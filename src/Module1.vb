@@ -19,6 +19,23 @@ Public blnLogOn As Boolean
 Public blnRunCommandAtAlarm As Boolean
 Public blnRunCommandStopAtExit As Boolean
 
+''' <summary>
+''' The playlist, one numbered line a file, as the playlist forms show it.
+''' </summary>
+Public Function NumberedPlaylist() As String
+    Dim i As Integer
+    Dim strTemp As String = ""
+
+    For i = 1 To intPlaylistCount
+        ' Pads single digits to line up with 10 to 15.
+        If i < 10 Then
+            strTemp &= "  "
+        End If
+        strTemp &= i.ToString & ")   " & strPlayList(i) & vbNewLine
+    Next
+    Return strTemp
+End Function
+
 
 Public Class PowerManagement
 

@@ -2,19 +2,9 @@ Public Class frmDeleteItemFromPlaylist
     Dim blnDeletion As Boolean
 
     Private Sub frmDeleteItemFromPlaylist_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim i As Integer
-        Dim strTemp As String = ""
-
         blnDeletion = False
         If intPlaylistCount > 0 Then
-            For i = 1 To intPlaylistCount
-                ' Pads single digits to line up with 10 to 15.
-                If i < 10 Then
-                    strTemp &= "  "
-                End If
-                strTemp &= i.ToString & ")   " & strPlayList(i) & vbNewLine
-            Next
-            txtPlaylist.Text = strTemp
+            txtPlaylist.Text = NumberedPlaylist()
         End If
     End Sub
 

@@ -393,8 +393,8 @@ Public Class frmMain
             chkPlayRandomFromPlaylist.Checked = False
             chkPlayAllFilesRandomly.Checked = False
         End If
-        ' A playlist alone is enough to start the alarm without a chosen file.
-        If lblMusic.Text <> "" Or intPlaylistCount <> 0 Then
+        ' Without a chosen file the alarm starts only when a random playlist mode picks one.
+        If lblMusic.Text <> "" Or chkPlayRandomFromPlaylist.Checked Or chkPlayAllFilesRandomly.Checked Then
             lblAlarmTime.Text = "Alarm time is " & DateTimePicker1.Value
             btnStartTimer.Text = "Started"
             btnStartTimer.Enabled = False

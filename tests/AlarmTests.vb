@@ -1,8 +1,10 @@
 Public Class AlarmTests
 
     <Fact>
-    Public Sub StartTimerWithNoFileAndNoPlaylistRefuses()
+    Public Sub StartTimerWithNoFileNeedsARandomPlaylistMode()
         OnUiThread(Sub()
+                       SetSetting("Playlist", "File1", "a.wav")
+                       SetSetting("Playlist", "File2", "b.wav")
                        Dim strTitle As String = Nothing
                        WhenModal(Sub(box)
                                      strTitle = box.Text
@@ -13,6 +15,11 @@ Public Class AlarmTests
                        Assert.Equal("Start Timer", strTitle)
                        Assert.False(form.Timer1.Enabled)
                        Assert.Equal("Start Timer", form.btnStartTimer.Text)
+                       form.chkPlayRandomFromPlaylist.Checked = True
+                       form.DateTimePicker1.Value = Now.AddHours(1)
+                       form.btnStartTimer.PerformClick()
+                       Assert.True(form.Timer1.Enabled)
+                       form.Close()
                    End Sub)
     End Sub
 

@@ -179,17 +179,18 @@ Public Class frmMain
     End Function
 
     Private Function ConvertDurationToMilliseconds(ByVal strDuration) As Integer
-        Dim intDurationMinutes, intDurationSeconds As Integer
+        Dim intDurationHours, intDurationMinutes, intDurationSeconds As Integer
         Dim intDurationMilliseconds As Integer = 0 'Return 0 if there is no duration.
 
         If InStr(strDuration, ":") > 0 Then
-            ' Reads fixed positions of an "hh:mm:ss" string: minutes at 4-5 and seconds at 7-8.
-            ' The hour field is not read, so "01:02:03" gives 2*60000 + 3*1000 = 123000. Text with
+            ' Reads fixed positions of an "hh:mm:ss" string: hours at 1-2, minutes at 4-5 and
+            ' seconds at 7-8, so "01:02:03" gives 3600000 + 2*60000 + 3*1000 = 3723000. Text with
             ' no colon returns 0.
+            intDurationHours = CInt(Val(Mid(strDuration, 1, 2))) * 60 * 60 * 1000
             intDurationMinutes = CInt(Val(Mid(strDuration, 4, 2))) * 60 * 1000
             intDurationSeconds = Val(Mid(strDuration, 7, 2))
             intDurationSeconds = intDurationSeconds * 1000
-            intDurationMilliseconds = intDurationMinutes + intDurationSeconds
+            intDurationMilliseconds = intDurationHours + intDurationMinutes + intDurationSeconds
         End If
 
         Return intDurationMilliseconds

@@ -25,6 +25,17 @@ Public Class PlayAllTests
     End Sub
 
     <Fact>
+    Public Sub ASongOverAnHourReArmsTheAlarmForItsWholeLength()
+        OnUiThread(Sub()
+                       Dim form As frmMain = StartWithPlayAll(MakeWav(3602))
+                       Dim dteClicked As Date = Now
+                       form.btnPlay.PerformClick()
+                       Assert.InRange(form.DateTimePicker1.Value, dteClicked.AddSeconds(3602.9), Now.AddSeconds(3603.1))
+                       form.Close()
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AFileWhoseLengthCannotBeReadEndsTheChain()
         OnUiThread(Sub()
                        Dim form As frmMain = StartWithPlayAll(TempFile(".wav", "not a sound"))

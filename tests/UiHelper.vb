@@ -43,10 +43,17 @@ Friend Module UiHelper
     ''' </summary>
     Friend Sub WhenModal(ByVal answer As Action(Of Form))
         Dim tmrAnswer As New System.Windows.Forms.Timer With {.Interval = 50}
+        Dim seen As Form = Nothing
         AddHandler tmrAnswer.Tick, Sub()
                                        ' The last one open is the innermost.
                                        Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(form) form.Modal AndAlso form.Visible)
-                                       If dialog Is Nothing Then Return
+                                       ' Mono may run a tick while it is still showing the window,
+                                       ' before its modal loop, and an answer then is lost; so the
+                                       ' answer waits for a second tick that sees the same window.
+                                       If dialog Is Nothing OrElse dialog IsNot seen Then
+                                           seen = dialog
+                                           Return
+                                       End If
                                        tmrAnswer.Stop()
                                        answer(dialog)
                                    End Sub

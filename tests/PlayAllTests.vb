@@ -27,11 +27,14 @@ Public Class PlayAllTests
     <Fact>
     Public Sub ASongOverAnHourReArmsTheAlarmForItsWholeLength()
         OnUiThread(Sub()
-                       Dim form As frmMain = StartWithPlayAll(MakeWav(3602))
+                       Dim strWav As String = MakeWav(3602)
+                       Dim form As frmMain = StartWithPlayAll(strWav)
                        Dim dteClicked As Date = Now
                        form.btnPlay.PerformClick()
                        Assert.InRange(form.DateTimePicker1.Value, dteClicked.AddSeconds(3602.9), Now.AddSeconds(3603.1))
                        form.Close()
+                       ' The hour-long WAV is about 29 MB; other temp files are small and stay.
+                       IO.File.Delete(strWav)
                    End Sub)
     End Sub
 

@@ -19,7 +19,7 @@ Public Class frmMain
     ''' </summary>
     Dim intPlayMemoryCounter As Integer 'Count 15 played music files
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
+    Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
         ' Uses the last folder only while it still exists, otherwise My Music.
         If My.Computer.FileSystem.DirectoryExists(strLastFolder) Then
             OpenFileDialog1.InitialDirectory = strLastFolder

@@ -26,7 +26,7 @@ Partial Class frmChangeMusicPlayer
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.btnSelectMusicPlayer = New System.Windows.Forms.Button()
         Me.lblMusicPlayer = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnExit = New System.Windows.Forms.Button()
         Me.btnSetDefaultValue = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
@@ -51,15 +51,15 @@ Partial Class frmChangeMusicPlayer
         Me.lblMusicPlayer.Size = New System.Drawing.Size(530, 30)
         Me.lblMusicPlayer.TabIndex = 2
         '
-        'Button1
+        'btnExit
         '
-        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.Location = New System.Drawing.Point(50, 225)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(110, 33)
-        Me.Button1.TabIndex = 3
-        Me.Button1.Text = "Exit"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnExit.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnExit.Location = New System.Drawing.Point(50, 225)
+        Me.btnExit.Name = "btnExit"
+        Me.btnExit.Size = New System.Drawing.Size(110, 33)
+        Me.btnExit.TabIndex = 3
+        Me.btnExit.Text = "Exit"
+        Me.btnExit.UseVisualStyleBackColor = True
         '
         'btnSetDefaultValue
         '
@@ -77,7 +77,7 @@ Partial Class frmChangeMusicPlayer
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(624, 358)
         Me.Controls.Add(Me.btnSetDefaultValue)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnExit)
         Me.Controls.Add(Me.lblMusicPlayer)
         Me.Controls.Add(Me.btnSelectMusicPlayer)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -92,6 +92,6 @@ Partial Class frmChangeMusicPlayer
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents btnSelectMusicPlayer As System.Windows.Forms.Button
     Friend WithEvents lblMusicPlayer As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnExit As System.Windows.Forms.Button
     Friend WithEvents btnSetDefaultValue As System.Windows.Forms.Button
 End Class

@@ -91,7 +91,7 @@ Public Class MusicTests
                                      settings.btnSelectMusicPlayer.PerformClick()
                                      strChosen = GetSetting("Music", "Player")
                                      settings.btnSetDefaultValue.PerformClick()
-                                     settings.Button1.PerformClick()
+                                     settings.btnExit.PerformClick()
                                  End Sub)
                        StartMain().MusicPlayerToolStripMenuItem.PerformClick()
                        Assert.Equal("/bin/true", strChosen)

@@ -23,7 +23,7 @@ Partial Class frmGetUpNow
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmGetUpNow))
-        Me.btnSelectOrrideSong = New System.Windows.Forms.Button()
+        Me.btnSelectOverrideSong = New System.Windows.Forms.Button()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.lblOverrideSong = New System.Windows.Forms.Label()
         Me.btnSetOverrideTime = New System.Windows.Forms.Button()
@@ -35,15 +35,15 @@ Partial Class frmGetUpNow
         Me.lblNote = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
-        'btnSelectOrrideSong
+        'btnSelectOverrideSong
         '
-        Me.btnSelectOrrideSong.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnSelectOrrideSong.Location = New System.Drawing.Point(48, 51)
-        Me.btnSelectOrrideSong.Name = "btnSelectOrrideSong"
-        Me.btnSelectOrrideSong.Size = New System.Drawing.Size(193, 34)
-        Me.btnSelectOrrideSong.TabIndex = 0
-        Me.btnSelectOrrideSong.Text = "Select Override Song"
-        Me.btnSelectOrrideSong.UseVisualStyleBackColor = True
+        Me.btnSelectOverrideSong.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSelectOverrideSong.Location = New System.Drawing.Point(48, 51)
+        Me.btnSelectOverrideSong.Name = "btnSelectOverrideSong"
+        Me.btnSelectOverrideSong.Size = New System.Drawing.Size(193, 34)
+        Me.btnSelectOverrideSong.TabIndex = 0
+        Me.btnSelectOverrideSong.Text = "Select Override Song"
+        Me.btnSelectOverrideSong.UseVisualStyleBackColor = True
         '
         'OpenFileDialog1
         '
@@ -140,7 +140,7 @@ Partial Class frmGetUpNow
         Me.Controls.Add(Me.lblSetOverrideTime)
         Me.Controls.Add(Me.btnSetOverrideTime)
         Me.Controls.Add(Me.lblOverrideSong)
-        Me.Controls.Add(Me.btnSelectOrrideSong)
+        Me.Controls.Add(Me.btnSelectOverrideSong)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -151,7 +151,7 @@ Partial Class frmGetUpNow
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents btnSelectOrrideSong As System.Windows.Forms.Button
+    Friend WithEvents btnSelectOverrideSong As System.Windows.Forms.Button
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents lblOverrideSong As System.Windows.Forms.Label
     Friend WithEvents btnSetOverrideTime As System.Windows.Forms.Button

@@ -2,7 +2,7 @@ Public Class frmGetUpNow
     Dim strOverrideTime As String
 
 
-    Private Sub btnSelectOrrideSong_Click(sender As System.Object, e As System.EventArgs) Handles btnSelectOrrideSong.Click
+    Private Sub btnSelectOverrideSong_Click(sender As System.Object, e As System.EventArgs) Handles btnSelectOverrideSong.Click
         OpenFileDialog1.Title = "Select Audio File"
         OpenFileDialog1.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyMusic
         OpenFileDialog1.ShowDialog()

@@ -14,7 +14,7 @@ Public Class GetUpNowTests
                        Dim strSong As String = MakeWav(1)
                        ConfigureGetUpNow(Sub(getUp)
                                              WhenAsked(strSong)
-                                             getUp.btnSelectOrrideSong.PerformClick()
+                                             getUp.btnSelectOverrideSong.PerformClick()
                                              WhenAsked("500")
                                              getUp.btnSetOverrideTime.PerformClick()
                                              getUp.btnOk.PerformClick()

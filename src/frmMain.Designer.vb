@@ -28,7 +28,7 @@ Partial Class frmMain
         Me.btnOpen = New System.Windows.Forms.Button()
         Me.lblMusic = New System.Windows.Forms.Label()
         Me.btnPlay = New System.Windows.Forms.Button()
-        Me.Process1 = New System.Diagnostics.Process()
+        Me.procMusicPlayer = New System.Diagnostics.Process()
         Me.btnStop = New System.Windows.Forms.Button()
         Me.DateTimePicker1 = New System.Windows.Forms.DateTimePicker()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
@@ -61,7 +61,7 @@ Partial Class frmMain
         Me.chkPlayRandomFromPlaylist = New System.Windows.Forms.CheckBox()
         Me.FileSystemWatcher1 = New System.IO.FileSystemWatcher()
         Me.chkPlayAllFilesRandomly = New System.Windows.Forms.CheckBox()
-        Me.Process2 = New System.Diagnostics.Process()
+        Me.procRunCommand = New System.Diagnostics.Process()
         Me.tmrSendKeys = New System.Windows.Forms.Timer(Me.components)
         Me.tmrRunCommandWakeUpNow = New System.Windows.Forms.Timer(Me.components)
         Me.MenuStrip1.SuspendLayout()
@@ -99,15 +99,15 @@ Partial Class frmMain
         Me.btnPlay.Text = "Test"
         Me.btnPlay.UseVisualStyleBackColor = True
         '
-        'Process1
+        'procMusicPlayer
         '
-        Me.Process1.StartInfo.Domain = ""
-        Me.Process1.StartInfo.LoadUserProfile = False
-        Me.Process1.StartInfo.Password = Nothing
-        Me.Process1.StartInfo.StandardErrorEncoding = Nothing
-        Me.Process1.StartInfo.StandardOutputEncoding = Nothing
-        Me.Process1.StartInfo.UserName = ""
-        Me.Process1.SynchronizingObject = Me
+        Me.procMusicPlayer.StartInfo.Domain = ""
+        Me.procMusicPlayer.StartInfo.LoadUserProfile = False
+        Me.procMusicPlayer.StartInfo.Password = Nothing
+        Me.procMusicPlayer.StartInfo.StandardErrorEncoding = Nothing
+        Me.procMusicPlayer.StartInfo.StandardOutputEncoding = Nothing
+        Me.procMusicPlayer.StartInfo.UserName = ""
+        Me.procMusicPlayer.SynchronizingObject = Me
         '
         'btnStop
         '
@@ -354,15 +354,15 @@ Partial Class frmMain
         Me.chkPlayAllFilesRandomly.Text = "Play all files from playlist (random)"
         Me.chkPlayAllFilesRandomly.UseVisualStyleBackColor = True
         '
-        'Process2
+        'procRunCommand
         '
-        Me.Process2.StartInfo.Domain = ""
-        Me.Process2.StartInfo.LoadUserProfile = False
-        Me.Process2.StartInfo.Password = Nothing
-        Me.Process2.StartInfo.StandardErrorEncoding = Nothing
-        Me.Process2.StartInfo.StandardOutputEncoding = Nothing
-        Me.Process2.StartInfo.UserName = ""
-        Me.Process2.SynchronizingObject = Me
+        Me.procRunCommand.StartInfo.Domain = ""
+        Me.procRunCommand.StartInfo.LoadUserProfile = False
+        Me.procRunCommand.StartInfo.Password = Nothing
+        Me.procRunCommand.StartInfo.StandardErrorEncoding = Nothing
+        Me.procRunCommand.StartInfo.StandardOutputEncoding = Nothing
+        Me.procRunCommand.StartInfo.UserName = ""
+        Me.procRunCommand.SynchronizingObject = Me
         '
         'tmrSendKeys
         '
@@ -409,7 +409,7 @@ Partial Class frmMain
     Friend WithEvents btnOpen As System.Windows.Forms.Button
     Friend WithEvents lblMusic As System.Windows.Forms.Label
     Friend WithEvents btnPlay As System.Windows.Forms.Button
-    Friend WithEvents Process1 As System.Diagnostics.Process
+    Friend WithEvents procMusicPlayer As System.Diagnostics.Process
     Friend WithEvents btnStop As System.Windows.Forms.Button
     Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnStartTimer As System.Windows.Forms.Button
@@ -442,7 +442,7 @@ Partial Class frmMain
     Friend WithEvents ShowLogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ConfigureGetUpNowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RunCommandWhenAlarmGoesOffToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Process2 As System.Diagnostics.Process
+    Friend WithEvents procRunCommand As System.Diagnostics.Process
     Friend WithEvents tmrSendKeys As System.Windows.Forms.Timer
     Friend WithEvents tmrRunCommandWakeUpNow As System.Windows.Forms.Timer
 

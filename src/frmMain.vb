@@ -114,12 +114,12 @@ Public Class frmMain
         End If
         If lblMusic.Text <> "" Then
             Try
-                Process1.StartInfo.FileName = strSavedMusicPlayer
-                Process1.StartInfo.Arguments = strParse 'Default file player Windows Media Player = C:\Program Files\Windows Media Player\Wmplayer.exe
+                procMusicPlayer.StartInfo.FileName = strSavedMusicPlayer
+                procMusicPlayer.StartInfo.Arguments = strParse 'Default file player Windows Media Player = C:\Program Files\Windows Media Player\Wmplayer.exe
                 ' Without the shell, FileName must be an executable path. A missing player raises
                 ' an exception, which is shown in the message box below.
-                Process1.StartInfo.UseShellExecute = False
-                Process1.Start()
+                procMusicPlayer.StartInfo.UseShellExecute = False
+                procMusicPlayer.Start()
                 If blnLogOn = True Then
                     ' A play is logged only after the player has started.
                     strLog &= Now() & "  " & strParse & vbCrLf
@@ -199,7 +199,7 @@ Public Class frmMain
     Private Sub btnPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlay.Click
         If blnPlayerStarted Then
             Try
-                Process1.Kill()
+                procMusicPlayer.Kill()
                 blnPlayerStarted = False
             Catch ex As Exception
             End Try
@@ -219,7 +219,7 @@ Public Class frmMain
         If blnPlayerStarted Then
             ' Kill throws if the process has already exited, so failures are ignored.
             Try 'Stop player
-                Process1.Kill()
+                procMusicPlayer.Kill()
             Catch ex As Exception
             End Try
         End If
@@ -227,15 +227,15 @@ Public Class frmMain
         ' The command process is killed only when both the run-command and stop-at-exit settings
         ' are on.
         If blnRunCommandAtAlarm = True And blnRunCommandStopAtExit = True Then
-            Try 'Stop process2
-                Process2.Kill()
+            Try 'Stop the command
+                procRunCommand.Kill()
             Catch ex As Exception
             End Try
         End If
 
 
-        Process1.Close()
-        Process2.Close()
+        procMusicPlayer.Close()
+        procRunCommand.Close()
 
 
         Try
@@ -372,7 +372,7 @@ Public Class frmMain
     Private Sub StopThePlayer()
         If blnPlayerStarted = True Then
             Try
-                Process1.Kill()
+                procMusicPlayer.Kill()
                 blnPlayerStarted = False
             Catch ex As Exception
             End Try
@@ -385,7 +385,7 @@ Public Class frmMain
         blnRunCommandAtAlarmAlreadyStarted = False
         If blnPlayerStarted = True Then
             Try
-                Process1.Kill()
+                procMusicPlayer.Kill()
                 blnPlayerStarted = False
             Catch ex As Exception
             End Try
@@ -414,7 +414,7 @@ Public Class frmMain
         If Now() >= DateTimePicker1.Value Then
             If blnPlayerStarted = True Then
                 Try
-                    Process1.Kill()
+                    procMusicPlayer.Kill()
                     blnPlayerStarted = False
                 Catch ex As Exception
                 End Try
@@ -436,12 +436,12 @@ Public Class frmMain
                     ' The flag is set before Start, so a command that fails to start is not
                     ' retried on the next alarm. Only btnStartTimer clears it.
                     blnRunCommandAtAlarmAlreadyStarted = True
-                    Process2.StartInfo.FileName = strRunCommandAtAlarm
+                    procRunCommand.StartInfo.FileName = strRunCommandAtAlarm
 
                     If strRunCommandCmdLineArguments <> "" Then
-                        Process2.StartInfo.Arguments = strRunCommandCmdLineArguments
+                        procRunCommand.StartInfo.Arguments = strRunCommandCmdLineArguments
                     End If
-                    Process2.Start()
+                    procRunCommand.Start()
                     If strSendKeys <> "" Then
                         ' The delay is in seconds; the default 15 gives 15000 ms.
                         tmrSendKeys.Interval = intSendKeysDelay * 1000
@@ -594,7 +594,7 @@ Public Class frmMain
     Private Sub StopToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopToolStripMenuItem.Click
         If blnPlayerStarted = True Then
             Try
-                Process1.Kill()
+                procMusicPlayer.Kill()
                 blnPlayerStarted = False
             Catch ex As Exception
             End Try
@@ -612,7 +612,7 @@ Public Class frmMain
     Private Sub SkipToNextSongToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SkipToNextSongToolStripMenuItem.Click
         If blnPlayerStarted = True Then
             Try
-                Process1.Kill()
+                procMusicPlayer.Kill()
                 blnPlayerStarted = False
             Catch ex As Exception
             End Try

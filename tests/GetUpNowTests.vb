@@ -53,7 +53,7 @@ Public Class GetUpNowTests
                        Assert.Equal(strFirst, form.lblMusic.Text)
                        form.btnPlay.PerformClick()
                        Assert.Equal(strGetUp, form.lblMusic.Text)
-                       Assert.Equal("""" & strGetUp & """", form.Process1.StartInfo.Arguments)
+                       Assert.Equal("""" & strGetUp & """", form.procMusicPlayer.StartInfo.Arguments)
                        form.Close()
                    End Sub)
     End Sub

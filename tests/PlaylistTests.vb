@@ -79,7 +79,7 @@ Public Class PlaylistTests
                        Dim form As frmMain = StartMain()
                        form.btnPlay.PerformClick()
                        Assert.Contains(form.lblMusic.Text, {"/music/a.mp3", "/music/b.mp3"})
-                       Assert.Equal(form.lblMusic.Text, form.Process1.StartInfo.Arguments)
+                       Assert.Equal(form.lblMusic.Text, form.procMusicPlayer.StartInfo.Arguments)
                        form.Close()
                    End Sub)
     End Sub

@@ -70,8 +70,8 @@ Public Class RunCommandTests
                        form.btnStartTimer.PerformClick()
                        Assert.True(PumpUntil(Function() form.tmrSendKeys.Enabled))
                        Assert.Equal(1000, form.tmrSendKeys.Interval)
-                       Dim intCommand As Integer = form.Process2.Id
-                       Assert.False(form.Process2.HasExited)
+                       Dim intCommand As Integer = form.procRunCommand.Id
+                       Assert.False(form.procRunCommand.HasExited)
                        Assert.Equal("", strLog)
                        Assert.True(PumpUntil(Function() Not form.tmrSendKeys.Enabled))
                        Assert.True(PumpUntil(Function() strLog <> ""))

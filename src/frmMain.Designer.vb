@@ -31,7 +31,7 @@ Partial Class frmMain
         Me.procMusicPlayer = New System.Diagnostics.Process()
         Me.btnStop = New System.Windows.Forms.Button()
         Me.DateTimePicker1 = New System.Windows.Forms.DateTimePicker()
-        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrAlarm = New System.Windows.Forms.Timer(Me.components)
         Me.lblSetTime = New System.Windows.Forms.Label()
         Me.btnStartTimer = New System.Windows.Forms.Button()
         Me.lblAlarmTime = New System.Windows.Forms.Label()
@@ -128,9 +128,9 @@ Partial Class frmMain
         Me.DateTimePicker1.Size = New System.Drawing.Size(148, 26)
         Me.DateTimePicker1.TabIndex = 4
         '
-        'Timer1
+        'tmrAlarm
         '
-        Me.Timer1.Interval = 1000
+        Me.tmrAlarm.Interval = 1000
         '
         'lblSetTime
         '
@@ -414,7 +414,7 @@ Partial Class frmMain
     Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnStartTimer As System.Windows.Forms.Button
     Friend WithEvents lblSetTime As System.Windows.Forms.Label
-    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents tmrAlarm As System.Windows.Forms.Timer
     Friend WithEvents lblAlarmTime As System.Windows.Forms.Label
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

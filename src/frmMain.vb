@@ -132,7 +132,7 @@ Public Class frmMain
                 End If
                 blnPlayerStarted = True
                 ' In play-all mode the alarm re-arms itself for the end of this song, so the next
-                ' Timer1 tick starts another song. A duration of "00:03:30" gives 210000 + 1000 =
+                ' tmrAlarm tick starts another song. A duration of "00:03:30" gives 210000 + 1000 =
                 ' 211000 ms from now. A zero duration ends the chain.
                 If chkPlayAllFilesRandomly.Checked And intDuration > 0 Then 'For playing all files from a playlist start new timer.
                     intDuration = intDuration + 1000
@@ -143,7 +143,7 @@ Public Class frmMain
                     btnAdd.Enabled = False
                     btnReset.Enabled = False
                     DateTimePicker1.Enabled = False
-                    Timer1.Enabled = True
+                    tmrAlarm.Enabled = True
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Play Music")
@@ -215,7 +215,7 @@ Public Class frmMain
 
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' The timer stops first so no tick can start a new song while the player is being killed.
-        Timer1.Enabled = False
+        tmrAlarm.Enabled = False
         If blnPlayerStarted Then
             ' Kill throws if the process has already exited, so failures are ignored.
             Try 'Stop player
@@ -402,14 +402,14 @@ Public Class frmMain
             btnAdd.Enabled = False
             btnReset.Enabled = False
             DateTimePicker1.Enabled = False
-            Timer1.Enabled = True
+            tmrAlarm.Enabled = True
         Else
             MsgBox("No music/sound file selected!", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Start Timer")
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' Timer1 ticks every 1000 ms. The picker shows only the time, but its full date is
+    Private Sub tmrAlarm_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrAlarm.Tick
+        ' tmrAlarm ticks every 1000 ms. The picker shows only the time, but its full date is
         ' compared, so a time already past fires on the next tick.
         If Now() >= DateTimePicker1.Value Then
             If blnPlayerStarted = True Then
@@ -419,7 +419,7 @@ Public Class frmMain
                 Catch ex As Exception
                 End Try
             End If
-            Timer1.Enabled = False
+            tmrAlarm.Enabled = False
             lblAlarmTime.Text = ""
             btnStartTimer.Text = "Start Timer"
             btnStartTimer.Enabled = True
@@ -480,7 +480,7 @@ Public Class frmMain
     End Sub
 
     Private Sub OffToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OffToolStripMenuItem.Click
-        Timer1.Enabled = False
+        tmrAlarm.Enabled = False
         lblAlarmTime.Text = ""
         btnStartTimer.Text = "Start Timer"
         btnStartTimer.Enabled = True
@@ -599,7 +599,7 @@ Public Class frmMain
             Catch ex As Exception
             End Try
         End If
-        Timer1.Enabled = False
+        tmrAlarm.Enabled = False
         lblAlarmTime.Text = ""
         btnStartTimer.Text = "Start Timer"
         btnStartTimer.Enabled = True
@@ -618,7 +618,7 @@ Public Class frmMain
             End Try
         End If
 
-        Timer1.Enabled = False
+        tmrAlarm.Enabled = False
         lblAlarmTime.Text = ""
         btnStartTimer.Text = "Start Timer"
         btnStartTimer.Enabled = True

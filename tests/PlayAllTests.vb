@@ -15,11 +15,11 @@ Public Class PlayAllTests
                        Dim dteClicked As Date = Now
                        form.btnPlay.PerformClick()
                        ' 3 s of song and 1 s more.
-                       Assert.True(form.Timer1.Enabled)
+                       Assert.True(form.tmrAlarm.Enabled)
                        Assert.InRange(form.DateTimePicker1.Value, dteClicked.AddSeconds(3.9), Now.AddSeconds(4.1))
                        Assert.Equal("Alarm time is " & form.DateTimePicker1.Value, form.lblAlarmTime.Text)
                        Assert.True(PumpUntil(Function() Split(strLog, vbCrLf).Length = 3, 8), strLog)
-                       Assert.True(form.Timer1.Enabled)
+                       Assert.True(form.tmrAlarm.Enabled)
                        form.Close()
                    End Sub)
     End Sub
@@ -43,7 +43,7 @@ Public Class PlayAllTests
         OnUiThread(Sub()
                        Dim form As frmMain = StartWithPlayAll(TempFile(".wav", "not a sound"))
                        form.btnPlay.PerformClick()
-                       Assert.False(form.Timer1.Enabled)
+                       Assert.False(form.tmrAlarm.Enabled)
                        Assert.Equal("", form.lblAlarmTime.Text)
                        form.Close()
                    End Sub)

@@ -188,8 +188,7 @@ Public Class frmMain
             ' no colon returns 0.
             intDurationHours = CInt(Val(Mid(strDuration, 1, 2))) * 60 * 60 * 1000
             intDurationMinutes = CInt(Val(Mid(strDuration, 4, 2))) * 60 * 1000
-            intDurationSeconds = Val(Mid(strDuration, 7, 2))
-            intDurationSeconds = intDurationSeconds * 1000
+            intDurationSeconds = CInt(Val(Mid(strDuration, 7, 2))) * 1000
             intDurationMilliseconds = intDurationHours + intDurationMinutes + intDurationSeconds
         End If
 
@@ -490,9 +489,7 @@ Public Class frmMain
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        Dim dtetemp As Date
-        dtetemp = DateAdd(DateInterval.Minute, Val(lstBoxAdd.SelectedItem.ToString), DateTimePicker1.Value)
-        DateTimePicker1.Value = dtetemp
+        DateTimePicker1.Value = DateAdd(DateInterval.Minute, Val(lstBoxAdd.SelectedItem.ToString), DateTimePicker1.Value)
     End Sub
 
     Private Sub btnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset.Click

@@ -68,12 +68,12 @@ Public Class frmMain
 
             Dim blnInPlayMemory As Boolean
             Dim x As Integer
-            Dim temp As Integer = 0
+            Dim intDraws As Integer = 0
             Do
                 blnInPlayMemory = False
 
                 randomValue = generator.Next(1, intPlaylistCount + 1) 'Random number playlist.
-                temp += 1
+                intDraws += 1
 
                 For x = 1 To 15
                     If strPlayList(randomValue) = strPlayMemory(x) Then
@@ -85,7 +85,7 @@ Public Class frmMain
                 If x >= 15 Then blnInPlayMemory = False
                 ' After more than 100 draws the current pick is accepted even if already played,
                 ' so the loop always ends.
-                If temp > 100 Then blnInPlayMemory = False
+                If intDraws > 100 Then blnInPlayMemory = False
             Loop Until blnInPlayMemory = False
             intPlayMemoryCounter += 1
             strPlayMemory(intPlayMemoryCounter) = strPlayList(randomValue)

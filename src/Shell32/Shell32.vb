@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports Alarm
-Imports System
 Imports System.Reflection
 Imports System.Runtime.InteropServices
 

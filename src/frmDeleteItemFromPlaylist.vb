@@ -38,19 +38,14 @@ Public Class frmDeleteItemFromPlaylist
         Next
         intPlaylistCount = 0
 
-        Dim strTemp As String = ""
         For intCount = 1 To 15
             If strArray(intCount) <> "" Then
                 strPlayList(intCount) = strArray(intCount)
-                If intCount < 10 Then
-                    strTemp &= "  "
-                End If
-                strTemp &= intCount.ToString & ")   " & strPlayList(intCount) & vbNewLine
                 ' After compaction, the last filled index equals the entry count.
                 intPlaylistCount = intCount
             End If
         Next
-        txtPlaylist.Text = strTemp
+        txtPlaylist.Text = NumberedPlaylist()
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -3,7 +3,10 @@ Public Class MusicTests
     <Fact>
     Public Sub SelectMusicFileShowsAndStoresItAndRemembersItsFolder()
         OnUiThread(Sub()
-                       Dim strFile As String = MakeWav(1)
+                       ' A folder of its own: closing Mono's file dialog while it still makes
+                       ' thumbnails of the images in the shared temp folder can deadlock.
+                       Dim strFile As String = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())).FullName, "song.wav")
+                       IO.File.Move(MakeWav(1), strFile)
                        Dim form As frmMain = StartMain()
                        WhenAsked(strFile)
                        form.btnOpen.PerformClick()
